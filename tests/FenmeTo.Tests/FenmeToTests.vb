@@ -73,6 +73,10 @@ Public Class FenmeToTests
         Return {Form.TextEGT1.Text, Form.TextEGT2.Text, Form.TextEGT3.Text, Form.TextEGT4.Text}
     End Function
 
+    Private Function SettingsShown() As String()
+        Return {Form.ComboBox1.Text, Form.ComboBoxTemp.Text, Form.ComboBoxOffset.Text, Form.ComboBox2.Text, Form.ComboBox4.Text}
+    End Function
+
     Private Function CurrentValues() As String()
         Return {Form.CurrentSpeed.Text, Form.CurrentTemp.Text, Form.CurrentOffset.Text, Form.CurrentIDType.Text, Form.CurrentID.Text, Form.CurrentUpdateSpeed.Text, Form.CurrentFilterValue.Text}
     End Function
@@ -122,7 +126,7 @@ Public Class FenmeToTests
         Form.ComboBox2.Text = "50hz"
         Connect()
         Assert.Equal(1, Form.TabControl1.SelectedIndex)
-        Assert.Equal({"500k", "°C", "0", "10hz", "0"}, {Form.ComboBox1.Text, Form.ComboBoxTemp.Text, Form.ComboBoxOffset.Text, Form.ComboBox2.Text, Form.ComboBox4.Text})
+        Assert.Equal({"500k", "°C", "0", "10hz", "0"}, SettingsShown())
         Assert.True(Form.RadioButton1.Checked AndAlso Form.RadioButton4.Checked)
         Assert.Equal({"500k", "°C", "0", "Std.", "2DA", "10hz", "0"}, CurrentValues())
     End Sub
@@ -158,7 +162,7 @@ Public Class FenmeToTests
         Form.ButtonReset.PerformClick()
         Round()
         Assert.Equal({"500k", "°C", "0", "Std.", "2DA", "10hz", "0"}, CurrentValues())
-        Assert.Equal({"500k", "°C", "0", "10hz", "1"}, {Form.ComboBox1.Text, Form.ComboBoxTemp.Text, Form.ComboBoxOffset.Text, Form.ComboBox2.Text, Form.ComboBox4.Text})
+        Assert.Equal({"500k", "°C", "0", "10hz", "1"}, SettingsShown())
         Assert.True(Form.RadioButton1.Checked AndAlso Form.RadioButton4.Checked)
     End Sub
 
@@ -221,7 +225,7 @@ Public Class FenmeToTests
         Connect()
         Assert.True(Form.RadioButton2.Checked AndAlso Form.RadioButton3.Checked)
         Assert.Equal({536870911D, &H1ABCDEF}, {Form.NumericUpDownCANID.Maximum, Form.NumericUpDownCANID.Value})
-        Assert.Equal({"500k", "°F", "-40", "25hz", "4"}, {Form.ComboBox1.Text, Form.ComboBoxTemp.Text, Form.ComboBoxOffset.Text, Form.ComboBox2.Text, Form.ComboBox4.Text})
+        Assert.Equal({"500k", "°F", "-40", "25hz", "4"}, SettingsShown())
         Assert.Equal({"500k", "°F", "-40", "Ext.", "1ABCDEF", "25hz", "4"}, CurrentValues())
         ' A reply after a reconnect is a first reply for the device, not for the Settings.
         Form.ComboBoxTemp.Text = "°C"
