@@ -62,6 +62,18 @@ Public Class FenmeToTests
         Round()
     End Sub
 
+    ''' <summary>Sends settings that differ from the Selvilia defaults in all but the bus speed.</summary>
+    Private Sub SendOtherThanDefaults()
+        Form.RadioButton2.PerformClick()
+        Form.RadioButton3.PerformClick()
+        Form.NumericUpDownCANID.Value = &H1ABCDEF
+        Form.ComboBox2.Text = "25hz"
+        Form.ComboBox4.Text = "4"
+        Form.ComboBoxTemp.Text = "°F"
+        Form.ComboBoxOffset.Text = "-40"
+        SendSettings()
+    End Sub
+
     ''' <summary>Ticks ReadTimer until a new reading shows; readings come once a period.</summary>
     Private Function Readings() As String()
         Form.TextBox2.Text = ""
@@ -153,12 +165,7 @@ Public Class FenmeToTests
     Public Sub ResetSendsTheSelviliaDefaults()
         Start()
         Connect()
-        Form.RadioButton2.PerformClick()
-        Form.ComboBox2.Text = "50hz"
-        Form.ComboBox4.Text = "4"
-        Form.ComboBoxTemp.Text = "°F"
-        Form.ComboBoxOffset.Text = "-40"
-        SendSettings()
+        SendOtherThanDefaults()
         Form.ButtonReset.PerformClick()
         Round()
         Assert.Equal({"500k", "°C", "0", "Std.", "2DA", "10hz", "0"}, CurrentValues())
@@ -212,14 +219,7 @@ Public Class FenmeToTests
     Public Sub StatusDecodingFillsSettingsOnTheFirstReplyOnly()
         Start()
         Connect()
-        Form.RadioButton2.PerformClick()
-        Form.RadioButton3.PerformClick()
-        Form.NumericUpDownCANID.Value = &H1ABCDEF
-        Form.ComboBox2.Text = "25hz"
-        Form.ComboBox4.Text = "4"
-        Form.ComboBoxTemp.Text = "°F"
-        Form.ComboBoxOffset.Text = "-40"
-        SendSettings()
+        SendOtherThanDefaults()
         Form.Button1.PerformClick()
         Reopen()
         Connect()
