@@ -86,7 +86,7 @@ Public Class FenmeTo
     End Sub
 
     Private Sub ConnectionTimer_Tick(sender As Object, e As EventArgs) Handles ConnectionTimer.Tick
-        Dim result As TPCANStatus
+        Dim result As TPCANStatus = TPCANStatus.PCAN_ERROR_ILLPARAMVAL
         Dim stsResult As TPCANStatus
         stsResult = PCANBasic.GetStatus(m_PcanHandle)
         ' The channel is only opened while the driver reports it not OK and no connection attempt
@@ -310,7 +310,7 @@ Public Class FenmeTo
                 TextBox2.Text = "Got message 0x67B"
 
 
-                ConnectionStatus = 1
+                ConnectionStatus = 2
                 ConnectionPingResponces += 1
                 DebTXT3.Text = ConnectionPingResponces
 

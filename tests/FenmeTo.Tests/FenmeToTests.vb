@@ -125,11 +125,18 @@ Public Class FenmeToTests
     End Sub
 
     <Fact>
-    Public Sub ConnectWithNoInterfaceShowsTheError()
+    Public Sub ConnectWithNoInterfaceOrNoSpeedShowsTheError()
         Start(absent:="1")
         Form.Button1.PerformClick()
         Tick(Form.ConnectionTimer)
         Assert.Equal("PCAN Interface NOT found: Error", Form.TextBox1.Text)
+        ' A speed text that matches no choice opens no channel.
+        Start()
+        Form.ComboBox3.Text = ""
+        Form.Button1.PerformClick()
+        Tick(Form.ConnectionTimer)
+        Assert.Equal("PCAN Interface NOT found: Error", Form.TextBox1.Text)
+        Assert.NotEqual(TPCANStatus.PCAN_ERROR_OK, PCANBasic.GetStatus(PCANBasic.PCAN_USBBUS1))
     End Sub
 
     <Fact>
@@ -322,15 +329,18 @@ Public Class FenmeToTests
     End Sub
 
     <Fact>
-    Public Sub LosingTheDeviceGoesBackToTheBlankTab()
+    Public Sub LosingTheDeviceAtAFixedSpeedGoesBackToTheBlankTabAfter50Pings()
         Start()
-        Connect()
+        Connect("500k")
         Form.ComboBox1.Text = "125k"
         SendSettings()
-        Assert.Equal(1, Form.TabControl1.SelectedIndex)
-        For i As Integer = 1 To 10
+        For i As Integer = 1 To 49
             Round()
         Next
+        Assert.Equal(1, Form.TabControl1.SelectedIndex)
+        Round()
         Assert.Equal(0, Form.TabControl1.SelectedIndex)
+        Round()
+        Assert.Equal("PCAN Interface Connected with 500k", Form.TextBox1.Text)
     End Sub
 End Class
