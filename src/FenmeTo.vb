@@ -191,7 +191,7 @@ Public Class FenmeTo
         stsResult = PCANBasic.Read(PCANBasic.PCAN_USBBUS1, CANMsg, CANTimeStamp)
         If stsResult = TPCANStatus.PCAN_ERROR_OK Then
             Dim CanMsgData As String
-            Dim FilterValue As Integer
+            Dim UpdatePeriod As Integer
 
             If CANMsg.ID = &H67BUI Then
                 DebTXT1.Text = "3"
@@ -261,9 +261,9 @@ Public Class FenmeTo
                         ' Bytes 4-5 hold a big-endian period in milliseconds, shown as 1000 /
                         ' period. For example 00 64 = 100 ms gives 10hz. A period of 0 divides as
                         ' Double and yields infinity instead of an exception.
-                        FilterValue = CInt(CANMsg.DATA(4)) << 8 Or CANMsg.DATA(5)
-                        CurrentUpdateSpeed.Text = (1000 / FilterValue) & "hz"
-                        ComboBox2.Text = (1000 / FilterValue) & "hz"
+                        UpdatePeriod = CInt(CANMsg.DATA(4)) << 8 Or CANMsg.DATA(5)
+                        CurrentUpdateSpeed.Text = (1000 / UpdatePeriod) & "hz"
+                        ComboBox2.Text = (1000 / UpdatePeriod) & "hz"
                         ComboBox4.Text = CANMsg.DATA(7)
                         FirstValueRead = True
                     End If
@@ -302,8 +302,8 @@ Public Class FenmeTo
                 Else
                     CurrentIDType.Text = "Std."
                 End If
-                FilterValue = CInt(CANMsg.DATA(4)) << 8 Or CANMsg.DATA(5)
-                CurrentUpdateSpeed.Text = (1000 / FilterValue) & "hz"
+                UpdatePeriod = CInt(CANMsg.DATA(4)) << 8 Or CANMsg.DATA(5)
+                CurrentUpdateSpeed.Text = (1000 / UpdatePeriod) & "hz"
 
                 CurrentFilterValue.Text = CANMsg.DATA(7)
 
