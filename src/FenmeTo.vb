@@ -52,10 +52,7 @@ Public Class FenmeTo
     ''' </summary>
     Private Sub SendCanMessage(CANId As UInt32, CANLength As Byte, ByVal CANData As Byte())
         Dim CANMessage As TPCANMsg
-        Dim CanMsgData As String
-        Dim result As TPCANStatus
 
-        CanMsgData = ""
         CANMessage = New TPCANMsg With {
             .DATA = Array.CreateInstance(GetType(Byte), 8)
         }
@@ -74,12 +71,7 @@ Public Class FenmeTo
         CANMessage.DATA(5) = CANData(5)
         CANMessage.DATA(6) = CANData(6)
         CANMessage.DATA(7) = CANData(7)
-        CanMsgData = "Tx: STD-0x" & String.Format("{0:X3}", CANMessage.ID)
-        For channel As Integer = 0 To CANMessage.DATA.Length - 1
-            CanMsgData = CanMsgData & "-"c
-            CanMsgData = CanMsgData & String.Format("{0:X2}", CANMessage.DATA(channel))
-        Next
-        result = PCANBasic.Write(m_PcanHandle, CANMessage)
+        PCANBasic.Write(m_PcanHandle, CANMessage)
     End Sub
     Private Sub Disconnect_CAN()
         PCANBasic.Uninitialize(m_PcanHandle)
@@ -181,8 +173,7 @@ Public Class FenmeTo
     End Sub
 
     Private Sub ReadTimer_Tick(sender As Object, e As EventArgs) Handles ReadTimer.Tick
-        Dim CANMsg As New TPCANMsg
-        CANMsg = New TPCANMsg()
+        Dim CANMsg As New TPCANMsg()
         Dim CANTimeStamp As New TPCANTimestamp()
         Dim stsResult As TPCANStatus
 
@@ -190,7 +181,6 @@ Public Class FenmeTo
         ' ticks.
         stsResult = PCANBasic.Read(PCANBasic.PCAN_USBBUS1, CANMsg, CANTimeStamp)
         If stsResult = TPCANStatus.PCAN_ERROR_OK Then
-            Dim CanMsgData As String
             Dim UpdatePeriod As Integer
 
             If CANMsg.ID = &H67BUI Then
