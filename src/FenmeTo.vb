@@ -8,12 +8,12 @@ Imports FenmeTo.Peak.Can.Basic
 ''' </summary>
 Public Class FenmeTo
 
-    Private ReadOnly m_Baudrate125 As Integer = CInt(TPCANBaudrate.PCAN_BAUD_125K)
-    Private ReadOnly m_Baudrate250 As Integer = CInt(TPCANBaudrate.PCAN_BAUD_250K)
-    Private ReadOnly m_Baudrate500 As Integer = CInt(TPCANBaudrate.PCAN_BAUD_500K)
-    Private ReadOnly m_Baudrate1000 As Integer = CInt(TPCANBaudrate.PCAN_BAUD_1M)
+    Private ReadOnly m_Baudrate125 As TPCANBaudrate = TPCANBaudrate.PCAN_BAUD_125K
+    Private ReadOnly m_Baudrate250 As TPCANBaudrate = TPCANBaudrate.PCAN_BAUD_250K
+    Private ReadOnly m_Baudrate500 As TPCANBaudrate = TPCANBaudrate.PCAN_BAUD_500K
+    Private ReadOnly m_Baudrate1000 As TPCANBaudrate = TPCANBaudrate.PCAN_BAUD_1M
     Private ReadOnly m_PcanHandle As Integer = PCANBasic.PCAN_USBBUS1
-    Private ReadOnly m_HwType As Integer = CInt(TPCANType.PCAN_TYPE_ISA)
+    Private ReadOnly m_HwType As TPCANType = TPCANType.PCAN_TYPE_ISA
     Private ConnectionStatus As Integer = 0 '0=off, 1=try, 2=connected
     Private ConnectionTryCount As Integer = 5
     Private ConnectionLostDelay As Integer = 50
@@ -209,12 +209,12 @@ Public Class FenmeTo
                             Case 1
                                 ComboBox1.Text = "125k"
                         End Select
-                        If (CANMsg.DATA(6) And CInt(&H80)) > 0 Then
+                        If (CANMsg.DATA(6) And &H80) > 0 Then
                             ComboBoxTemp.Text = "°C"
                         Else
                             ComboBoxTemp.Text = "°F"
                         End If
-                        If (CANMsg.DATA(6) And CInt(&H40)) > 0 Then
+                        If (CANMsg.DATA(6) And &H40) > 0 Then
                             ComboBoxOffset.Text = "0"
                         Else
                             ComboBoxOffset.Text = "-40"
@@ -272,12 +272,12 @@ Public Class FenmeTo
                     Case 1
                         CurrentSpeed.Text = "125k"
                 End Select
-                If (CANMsg.DATA(6) And CInt(&H80)) > 0 Then
+                If (CANMsg.DATA(6) And &H80) > 0 Then
                     CurrentTemp.Text = "°C"
                 Else
                     CurrentTemp.Text = "°F"
                 End If
-                If (CANMsg.DATA(6) And CInt(&H40)) > 0 Then
+                If (CANMsg.DATA(6) And &H40) > 0 Then
                     CurrentOffset.Text = "0"
                 Else
                     CurrentOffset.Text = "-40"
