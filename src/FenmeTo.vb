@@ -300,7 +300,6 @@ Public Class FenmeTo
                 TextBox2.Text = "Got message 0x67B"
 
 
-                ConnectionStatus = 2
                 ConnectionPingResponces += 1
                 DebTXT3.Text = ConnectionPingResponces
 
